@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Mode is matched case-insensitively; any other mode leaves the target unchanged.
 ''' </summary>
-Module Hanten
+Public Module Hanten
     '-------------------------------------------------------------------------------
     ' 反転（鏡像）する際の座標計算
     '-------------------------------------------------------------------------------
